@@ -1,9 +1,4 @@
 Public Class TreeNodeInfo
-    Public Enum TreeNodeType
-        ventas
-        roles_usuarios
-        operaciones_sistema
-    End Enum
     Sub New(ByVal ItemTypeArg As TreeNodeType)
         _Type = ItemTypeArg
     End Sub
@@ -40,14 +35,14 @@ Public Class Form1
         ' Indexes follow ImageList1's key order, 0 to 3; reordering those images changes the
         ' icons.
         Select Case _onlineUser.cust_PhoneDayType
-            Case PhoneType.None
+            Case PhoneType.Home
                 e.ImageIndex = 0
-            Case PhoneType.Telephone
+            Case PhoneType.Work
                 e.ImageIndex = 1
-            Case PhoneType.Fax
+            Case PhoneType.Pager
                 e.ImageIndex = 2
                 e.RowForeColor = Color.Red
-            Case PhoneType.Cellular
+            Case PhoneType.Mobile
                 e.ImageIndex = 3
         End Select
 
