@@ -57,7 +57,7 @@ Public Class ExplorerForm1
         Me.CustomersBO1.FillTop100()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'updates the window with the current record's information
         Me.ThemedDetailWindow1.Items.Item("CustomerName").Value = String.Format("{0}, {1}", Me.CustomersBO1.cust_LastName, Me.CustomersBO1.cust_FirstName)
         ' Items 1 and 2 are found by position, so they depend on the designer order: CustomerName,
