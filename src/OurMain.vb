@@ -67,6 +67,10 @@ Public Class OurMain
         e.Graphics.DrawString("StrataFrame", Font, Brushes.Red, 100.0F, 100.0F)
     End Sub
 
+    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
+        Me.Close()
+    End Sub
+
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         ShowForm(GetType(WizardForm1))
     End Sub
