@@ -42,7 +42,7 @@ Public Class StartTests
     <Fact>
     Public Sub TheStartOpensOurMainWhoseToolbarOpensChildrenInsideIt()
         AddCustomers({"John", "Smith", "Dallas", "TX", "USA", PhoneType.Home})
-        Dim container As Boolean
+        Dim container, exited As Boolean
         Dim children As Form() = Nothing
         Dim windowsMenu As String() = Nothing
         Dim firstName As String = Nothing
@@ -56,13 +56,15 @@ Public Class StartTests
                          windowsMenu = main.ToolStripMenuItem4.DropDownItems.Cast(Of ToolStripItem)().Select(Function(item) item.Text).ToArray()
                          firstName = DirectCast(children(0), BrowseSample).Textbox1.Text
                          main.ToolStripMenuItem9.PerformClick()
+                         exited = main.IsDisposed
+                         If Not exited Then main.Close()
                      End Sub)
         Start()
         Assert.True(container)
         Assert.Equal({GetType(BrowseSample), GetType(Form2)}, children.Select(Function(child) child.GetType()))
         Assert.Contains(windowsMenu, Function(text) text.Contains("Form2"))
         Assert.Equal("John", firstName)
-        Assert.Empty(Application.OpenForms.OfType(Of OurMain)())
+        Assert.True(exited)
     End Sub
 
     <Fact>
