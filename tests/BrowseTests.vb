@@ -57,9 +57,4 @@ Public Class BrowseTests
         Assert.Equal(0, Form.CustomersBO1.CurrentRowIndex)
     End Sub
 
-    Public Overrides Sub Dispose()
-        Main.Dispose()
-        MyBase.Dispose()
-    End Sub
-
 End Class

@@ -54,9 +54,4 @@ Public Class ExplorerTests
         Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(window) window.Text = "Processing...")
     End Sub
 
-    Public Overrides Sub Dispose()
-        Main.Dispose()
-        MyBase.Dispose()
-    End Sub
-
 End Class

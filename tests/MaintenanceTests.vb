@@ -73,9 +73,4 @@ Public Class MaintenanceTests
         Assert.Single(Main.MdiChildren)
     End Sub
 
-    Public Overrides Sub Dispose()
-        Main.Dispose()
-        MyBase.Dispose()
-    End Sub
-
 End Class

@@ -44,7 +44,8 @@ Public MustInherit Class DatabaseTest
                End Sub)
     End Sub
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+    ''' <summary>Closes every window the test opened.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             form.Dispose()
         Next

@@ -56,9 +56,4 @@ Public Class WizardTests
         Assert.Same(Form.WizardPage3, Form.WizardControl1.CurrentPage)
     End Sub
 
-    Public Overrides Sub Dispose()
-        Main.Dispose()
-        MyBase.Dispose()
-    End Sub
-
 End Class
