@@ -51,8 +51,8 @@ Public MustInherit Class DatabaseTest
         Next
     End Sub
 
-    Protected Shared Sub RunAppMain(ByVal handler As String, ParamArray args As Object())
-        GetType(AppMain).GetMethod(handler, BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, args)
+    Private Shared Sub RunAppMain(ByVal handler As String)
+        GetType(AppMain).GetMethod(handler, BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)
     End Sub
 
     ''' <summary>Runs SQL on the test's database, its values as parameters @p0, @p1, ...; returns the first value.</summary>
