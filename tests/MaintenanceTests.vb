@@ -18,6 +18,14 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
+    Public Sub OneChangeToABoundFieldEnablesSaveAndUndoAndHoldsTheRow()
+        Dim form As BrowseSample = OpenFromMain(Of BrowseSample)(Main, Main.tsi_Customers)
+        form.Textbox1.Text = "Jon"
+        Dim items As ToolStripItemCollection = form.MaintenanceFormToolStrip1.Items
+        Assert.Equal({True, True, False}, {items("Save").Enabled, items("Undo").Enabled, items("Next").Enabled})
+    End Sub
+
+    <Fact>
     Public Sub NewTypedAndSavedCustomerIsInTheDatabase()
         Dim form As BrowseSample = OpenFromMain(Of BrowseSample)(Main, Main.tsi_Customers)
         ClickTool(form.MaintenanceFormToolStrip1, "New")

@@ -43,6 +43,7 @@ Namespace MicroFour.StrataFrame.Business
             _Table.Columns.AddRange(CreateTableSchema())
             _View = New DataView(_Table, "", "", DataViewRowState.CurrentRows)
             AddHandler _Table.ColumnChanged, AddressOf Table_ColumnChanged
+            AddHandler _Table.RowChanged, Sub(sender, e) RaiseEvent StateChanged(Me, EventArgs.Empty)
         End Sub
 
         Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
@@ -400,7 +401,6 @@ Namespace MicroFour.StrataFrame.Business
                     If control.BindingField = e.Column.ColumnName AndAlso control.ControlSourceUpdateMode = ControlUpdateMode.OnPropertyChanged Then RefreshControl(control)
                 Next
             End If
-            RaiseEvent StateChanged(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub RaiseParentFormLoading()
