@@ -43,7 +43,8 @@ Namespace MicroFour.StrataFrame.Business
             _Table.Columns.AddRange(CreateTableSchema())
             _View = New DataView(_Table, "", "", DataViewRowState.CurrentRows)
             AddHandler _Table.ColumnChanged, AddressOf Table_ColumnChanged
-            AddHandler _Table.RowChanged, Sub(sender, e) RaiseEvent StateChanged(Me, EventArgs.Empty)
+            ' An edit is told once it is in the row; filling, adding, saving and undoing tell it themselves.
+            AddHandler _Table.RowChanged, Sub(sender, e) If e.Action = DataRowAction.Change Then RaiseEvent StateChanged(Me, EventArgs.Empty)
         End Sub
 
         Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
