@@ -32,11 +32,11 @@ Public Class OurMain
         Dim AllowShow As Boolean = True
         Dim Child As Form
         ' Matching is by exact runtime type, so subclasses do not count; an existing copy is
-        ' focused instead of opening another.
+        ' activated instead of opening another.
         If AllowDuplicate = False Then
             For Each Child In MdiChildren
                 If Child.GetType Is ItemType Then
-                    Child.Focus()
+                    Child.Activate()
                     AllowShow = False
                     Exit For
                 End If

@@ -77,8 +77,10 @@ Public Class MaintenanceTests
         Assert.Equal({"John", "Smith"}, {form.CustomerNameControl1.Textbox1.Text, form.CustomerNameControl1.Textbox3.Text})
         ClickTool(form.MaintenanceFormToolStrip1, "Next")
         Assert.Equal({"Mary", "Jones"}, {form.CustomerNameControl1.Textbox1.Text, form.CustomerNameControl1.Textbox3.Text})
+        Main.tsi_Customers.PerformClick()
         Main.tsiCustomControls.PerformClick()
-        Assert.Single(Main.MdiChildren)
+        Assert.Single(Main.MdiChildren.OfType(Of Form2)())
+        Assert.Same(form, Main.ActiveMdiChild)
     End Sub
 
 End Class
