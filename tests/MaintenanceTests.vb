@@ -39,6 +39,17 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
+    Public Sub SavingOneWindowKeepsWhatAnotherSavedInTheSameCustomer()
+        Dim customers As BrowseSample = OpenFromMain(Of BrowseSample)(Main, Main.tsi_Customers)
+        Dim controls As Form2 = OpenFromMain(Of Form2)(Main, Main.tsiCustomControls)
+        controls.CustomerNameControl1.Textbox2.Text = "Q"
+        ClickTool(controls.MaintenanceFormToolStrip1, "Save")
+        customers.Textbox3.Text = "Smythe"
+        ClickTool(customers.MaintenanceFormToolStrip1, "Save")
+        Assert.Equal("Q Smythe", Execute("SELECT cust_MiddleName || ' ' || cust_LastName FROM Customers WHERE cust_FirstName = @p0", "John"))
+    End Sub
+
+    <Fact>
     Public Sub SaveOfACustomerWithoutALastNameIsRefusedAndItsBrokenRulesShown()
         Dim form As BrowseSample = OpenFromMain(Of BrowseSample)(Main, Main.tsi_Customers)
         ClickTool(form.MaintenanceFormToolStrip1, "New")

@@ -258,7 +258,7 @@ Namespace MicroFour.StrataFrame.Business
             Return True
         End Function
 
-        ''' <summary>Writes one row's change: INSERT, UPDATE or DELETE by the primary key.</summary>
+        ''' <summary>Writes one row's change: INSERT, UPDATE of the changed fields or DELETE by the primary key.</summary>
         Private Sub Execute(ByVal connection As SqliteConnection, ByVal row As DataRow)
             Dim command As SqliteCommand = connection.CreateCommand()
             Dim table As String = "[" & TableName & "]"
@@ -269,7 +269,8 @@ Namespace MicroFour.StrataFrame.Business
             Next
             ' A single integer key is numbered by SQLite on insert.
             Dim numbered As Boolean = keys.Length = 1 AndAlso _Table.Columns(keys(0)).DataType Is GetType(Int32)
-            Dim fields As List(Of DataColumn) = _Table.Columns.Cast(Of DataColumn)().Where(Function(c) Not (numbered AndAlso c.ColumnName = keys(0))).ToList()
+            ' An update writes only the fields changed, and keeps what another window saved in the others.
+            Dim fields As List(Of DataColumn) = _Table.Columns.Cast(Of DataColumn)().Where(Function(c) Not (numbered AndAlso c.ColumnName = keys(0)) AndAlso (row.RowState <> DataRowState.Modified OrElse Not Object.Equals(row(c, DataRowVersion.Original), row(c)))).ToList()
             For i As Integer = 0 To fields.Count - 1
                 If row.RowState <> DataRowState.Deleted Then command.Parameters.AddWithValue("@p" & i, row(fields(i)))
             Next
@@ -277,6 +278,7 @@ Namespace MicroFour.StrataFrame.Business
                 Case DataRowState.Deleted
                     command.CommandText = "DELETE FROM " & table & " WHERE " & where
                 Case DataRowState.Modified
+                    If fields.Count = 0 Then Return
                     command.CommandText = "UPDATE " & table & " SET " & String.Join(", ", fields.Select(Function(c, i) "[" & c.ColumnName & "] = @p" & i)) & " WHERE " & where
                 Case DataRowState.Added
                     command.CommandText = "INSERT INTO " & table & " (" & String.Join(", ", fields.Select(Function(c) "[" & c.ColumnName & "]")) & ") VALUES (" & String.Join(", ", fields.Select(Function(c, i) "@p" & i)) & ")"
