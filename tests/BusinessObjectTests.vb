@@ -25,6 +25,22 @@ Public Class BusinessObjectTests
     End Sub
 
     <Fact>
+    Public Sub MyTableUpdateOfARowChangedSinceItWasReadIsRefused()
+        Execute("INSERT INTO MyTable (mt_fname, mt_lname) VALUES (@p0, @p1)", "Ada", "Lovelace")
+        Dim first As New MyTableBO(), second As New MyTableBO()
+        first.FillAll()
+        second.FillAll()
+        first.mt_City = "London"
+        Assert.True(first.Save())
+        second.mt_City = "Paris"
+        Assert.Throws(Of System.Data.DBConcurrencyException)(Function() second.Save())
+        Assert.Equal("London", Execute("SELECT mt_City FROM MyTable"))
+        first.mt_City = "Leeds"
+        Assert.True(first.Save())
+        Assert.Equal("Leeds", Execute("SELECT mt_City FROM MyTable"))
+    End Sub
+
+    <Fact>
     Public Sub CustomerNotesAreAddedSavedAndFilled()
         AddCustomers({"John", "Smith", "Dallas", "TX", "USA", PhoneType.Work})
         Dim notes As New CustomerNotesBO()

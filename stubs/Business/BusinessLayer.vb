@@ -267,6 +267,13 @@ Namespace MicroFour.StrataFrame.Business
             For i As Integer = 0 To keys.Length - 1
                 command.Parameters.AddWithValue("@k" & i, row(keys(i), If(row.RowState = DataRowState.Added, DataRowVersion.Current, DataRowVersion.Original)))
             Next
+            ' Optimistic concurrency: an update holds only while the row keeps the version it was read with.
+            Dim versioned As Boolean = row.RowState = DataRowState.Modified AndAlso RowVersionOrTimestampColumn <> "" AndAlso UpdateConcurrencyType = Data.ConcurrencyTypeOptions.Optimistic
+            If versioned Then
+                where &= " AND [" & RowVersionOrTimestampColumn & "] = @v"
+                command.Parameters.AddWithValue("@v", row(RowVersionOrTimestampColumn, DataRowVersion.Original))
+                row(RowVersionOrTimestampColumn) = CInt(row(RowVersionOrTimestampColumn, DataRowVersion.Original)) + 1
+            End If
             ' A single integer key is numbered by SQLite on insert.
             Dim numbered As Boolean = keys.Length = 1 AndAlso _Table.Columns(keys(0)).DataType Is GetType(Int32)
             ' An update writes only the fields changed, and keeps what another window saved in the others.
@@ -285,7 +292,7 @@ Namespace MicroFour.StrataFrame.Business
                 Case Else
                     Return
             End Select
-            command.ExecuteNonQuery()
+            If command.ExecuteNonQuery() = 0 AndAlso versioned Then Throw New DBConcurrencyException("The row was changed by another user since it was read.")
             If numbered AndAlso row.RowState = DataRowState.Added Then
                 command.CommandText = "SELECT last_insert_rowid()"
                 row(keys(0)) = Convert.ToInt32(command.ExecuteScalar())
