@@ -21,9 +21,7 @@ Public Class BrowseSample
 
 
     Private Sub BrowseDialog1_RowPopulating(ByVal e As MicroFour.StrataFrame.UI.Windows.Forms.RowPopulatingEventArgs)
-        Dim NewItem As CustomersBO = CType(e.BusinessObject, CustomersBO)
         e.ImageIndex = 0
-        NewItem = Nothing
     End Sub
     Private Sub CustomersBO1_ParentFormLoading() Handles CustomersBO1.ParentFormLoading
         'Fill the top 100 rows when loading

@@ -118,9 +118,7 @@ Public Class CustomerBrowse
     Private Sub CustomerBrowse_RowPopulating(ByVal e As RowPopulatingEventArgs) Handles Me.RowPopulating
 
         'Alternatively, could use an image from a resource file here.
-        Dim b As CustomersBO = CType(e.BusinessObject, CustomersBO)
         ' Every row gets the same icon, image 0 from _Images.
         e.ImageIndex = 0
-        b = Nothing
     End Sub
 End Class
