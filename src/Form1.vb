@@ -27,14 +27,14 @@ Public Class Form1
 #End Region
 
     Private Sub ListView1_RowPopulating(ByVal e As MicroFour.StrataFrame.UI.Windows.Forms.RowPopulatingEventArgs) Handles ListView1.RowPopulating
-        Dim _onlineUser As CustomersBO = e.BusinessObject
+        Dim customer As CustomersBO = e.BusinessObject
 
         e.UseGroup = True
         ' The enum name heads the group, so each phone type gets one group.
-        e.GroupHeaderText = _onlineUser.cust_PhoneDayType.ToString
+        e.GroupHeaderText = customer.cust_PhoneDayType.ToString
         ' Indexes follow ImageList1's key order, 0 to 3; reordering those images changes the
         ' icons.
-        Select Case _onlineUser.cust_PhoneDayType
+        Select Case customer.cust_PhoneDayType
             Case PhoneType.Home
                 e.ImageIndex = 0
             Case PhoneType.Work
@@ -48,12 +48,11 @@ Public Class Form1
 
         ' Column 3 is "My Value", forced to "N/A" in the designer; this shows the primary key
         ' instead.
-        e.Values.ItemByColumnIndex(3).DisplayValue = _onlineUser.cust_pk.ToString
-        _onlineUser = Nothing
+        e.Values.ItemByColumnIndex(3).DisplayValue = customer.cust_pk.ToString
     End Sub
 
     Private Sub Textbox4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textbox4.TextChanged
-        Dim foundItem As New ListViewItem
+        Dim foundItem As ListViewItem
         ' Finds the first item whose text starts with the search text; on no match the list stays
         ' put.
         foundItem = ListView1.FindItemWithText(Textbox4.Text)
